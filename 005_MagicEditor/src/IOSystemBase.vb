@@ -1,0 +1,89 @@
+Imports System.Runtime.Serialization.Formatters.Binary
+Imports System.IO
+Imports System.Xml.Serialization
+
+Public Module IOSystemBase
+    Public Function ReadHashTableFromBinaryFile(ByVal StrFileName As String) As Hashtable
+        Dim binfo As BinaryFormatter = New BinaryFormatter
+        ' The file is opened outside the Try, so a missing file throws to the caller instead of
+        ' returning Nothing.
+        Dim strmLoad As FileStream = New FileStream(StrFileName, FileMode.Open)
+        Dim tblSaved As Hashtable
+        Try
+            ' Any deserialization failure returns Nothing, and Finally closes the stream in both
+            ' cases.
+            tblSaved = CType(binfo.Deserialize(strmLoad), Hashtable)
+
+        Catch
+            '-- An exception probably occurs because you switched between incompatible versions of Tester.
+            tblSaved = Nothing
+        Finally
+            strmLoad.Close()
+        End Try
+        Return tblSaved
+    End Function
+
+    ''' <summary>
+    ''' BinaryFormatter requires every key and value in the table to be marked Serializable.
+    ''' </summary>
+    Public Sub WriteHashTableToBinaryFile(ByVal strFileName As String, ByVal obj As Hashtable)
+        Dim binfo As BinaryFormatter = New BinaryFormatter
+        Dim strmSave As FileStream = New FileStream(strFileName, FileMode.OpenOrCreate)
+        binfo.Serialize(strmSave, obj)
+        strmSave.Close()
+    End Sub
+
+    Public Function ReadHashTableXMLFile(ByVal StrFileName As String) As Hashtable
+        Dim xmlfo As XmlSerializer = New XmlSerializer(GetType(Hashtable))
+        Dim strmLoad As FileStream = New FileStream(StrFileName, FileMode.Open)
+        Dim tblSaved As Hashtable
+        Try
+            tblSaved = CType(xmlfo.Deserialize(strmLoad), Hashtable)
+
+        Catch
+            '-- An exception probably occurs because you switched between incompatible versions of Tester.
+            tblSaved = Nothing
+        Finally
+            strmLoad.Close()
+        End Try
+        Return tblSaved
+    End Function
+
+    Public Sub WriteHashTableToXMLFile(ByVal strFileName As String, ByVal obj As Hashtable)
+        Dim xmlfo As XmlSerializer = New XmlSerializer(GetType(Hashtable))
+        Dim strmSave As FileStream = New FileStream(strFileName, FileMode.OpenOrCreate)
+        xmlfo.Serialize(strmSave, obj)
+        strmSave.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The StreamWriter overwrites an existing file and writes UTF-8. mType must be the object's
+    ''' actual type or one the serializer can handle for it.
+    ''' </summary>
+    Public Sub WriteObjectToXMLFile(ByVal obj As Object, ByVal mType As Type, ByVal FileName As String)
+        Dim xml_Object As XmlSerializer = New XmlSerializer(mType)
+        Dim StreamWriterObj As StreamWriter = New StreamWriter(FileName)
+        xml_Object.Serialize(StreamWriterObj, obj)
+        StreamWriterObj.Close()
+    End Sub
+    ''' <summary>
+    ''' The caller casts the result to mType. Unlike the Hashtable readers, errors from opening or
+    ''' parsing reach the caller.
+    ''' </summary>
+    Public Function ReadObjectFromXMLFile(ByVal mType As Type, ByVal FileName As String) As Object
+        Dim xml_Object As XmlSerializer = New XmlSerializer(mType)
+        Dim StreamReaderObj As StreamReader = New StreamReader(FileName)
+        Dim OutObject As Object = xml_Object.Deserialize(StreamReaderObj)
+        StreamReaderObj.Close()
+        Return OutObject
+    End Function
+
+    ''' <summary>
+    ''' CreateDirectory also creates any missing parent folders.
+    ''' </summary>
+    Public Sub CreateDirectoryWhenNotExists(ByVal strDirectoryPath As String)
+        If Not Directory.Exists(strDirectoryPath) Then Directory.CreateDirectory(strDirectoryPath)
+
+    End Sub
+
+End Module

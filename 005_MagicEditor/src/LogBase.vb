@@ -1,0 +1,25 @@
+Imports System.IO
+
+
+''' <summary>
+''' Both files are opened for appending and held open for the object's lifetime. StreamWriter
+''' buffers, so lines reach disk only on flush or close.
+''' </summary>
+Public Class LogBase
+
+    Private strLogFileName As String
+    Dim swLog As StreamWriter
+    Dim swErrLog As StreamWriter
+
+    Public Sub New(ByVal LogFileName As String, ByVal ErrLogFileName As String)
+        swLog = New StreamWriter(LogFileName, True)
+        swErrLog = New StreamWriter(ErrLogFileName, True)
+    End Sub
+
+    Public Sub Writelog(ByVal strLog As String)
+        swLog.WriteLine(strLog)
+    End Sub
+    Public Sub Writelog(ByVal ex As Exception)
+
+    End Sub
+End Class
