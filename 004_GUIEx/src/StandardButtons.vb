@@ -23,7 +23,7 @@ Public Class CancelButton
         ButtonStyle = Style.Flat
         ButtonText = "Cancel"
         ForeColor = Color.Black
-        Image = ExternalResource.IconPackage.GetDefaultImage(ExternalResource.IconPackage.IconType.Cancel)
+        Image = ExternalResource.IconPackage.GetDefaultImage(ExternalResource.IconPackage.IconType.Cross)
     End Sub
 End Class
 Public Class OpenButton
@@ -35,7 +35,7 @@ Public Class OpenButton
         ButtonStyle = Style.Flat
         ButtonText = "Open"
         ForeColor = Color.Black
-        Image = ExternalResource.IconPackage.GetDefaultImage(ExternalResource.IconPackage.IconType.Open)
+        Image = ExternalResource.IconPackage.GetDefaultImage(ExternalResource.IconPackage.IconType.OpenFile)
     End Sub
 End Class
 Public Class ExitButton
@@ -47,8 +47,8 @@ Public Class ExitButton
         ButtonStyle = Style.Flat
         ButtonText = "Exit"
         ForeColor = Color.Black
-        ' The label reads "Exit" but the icon comes from IconType.Quit.
-        Image = ExternalResource.IconPackage.GetDefaultImage(ExternalResource.IconPackage.IconType.Quit)
+        ' The label reads "Exit" but the icon comes from IconType.ExitApp.
+        Image = ExternalResource.IconPackage.GetDefaultImage(ExternalResource.IconPackage.IconType.ExitApp)
     End Sub
 End Class
 Public Class OKButton

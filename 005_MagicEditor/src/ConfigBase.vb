@@ -39,3 +39,11 @@ Public Class ConfigBase
     End Sub
 
 End Class
+
+''' <summary>
+''' The file formats that ConfigBase saves and reads.
+''' </summary>
+Public Enum ConfigFileFormat
+    XML
+    Binary
+End Enum

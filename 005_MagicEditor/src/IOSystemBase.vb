@@ -2,6 +2,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.IO
 Imports System.Xml.Serialization
 
+Namespace Global.BasicLib
 Public Module IOSystemBase
     Public Function ReadHashTableFromBinaryFile(ByVal StrFileName As String) As Hashtable
         Dim binfo As BinaryFormatter = New BinaryFormatter
@@ -87,3 +88,4 @@ Public Module IOSystemBase
     End Sub
 
 End Module
+End Namespace

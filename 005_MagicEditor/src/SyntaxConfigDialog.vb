@@ -24,6 +24,14 @@ Public Class SyntaxConfigDialog
         AddHandler Me.Load, AddressOf CodeConfigDialog_Load
     End Sub
 
+    Private Sub CodeConfigDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Text = GetTextInLanguageDoc("SyntaxConfig", TextMode.Text)
+        MyOpenSavePanel.Open_Text = GetTextInLanguageDoc("Open", TextMode.Text)
+        MyOpenSavePanel.Save_Text = GetTextInLanguageDoc("Save", TextMode.Text)
+        MyOpenSavePanel.Exit_Text = GetTextInLanguageDoc("Exit", TextMode.Text)
+        btnSyntaxRule.Text = GetTextInLanguageDoc("FoldRule", TextMode.Text)
+    End Sub
+
     Private Sub btnLoad_Click() Handles MyOpenSavePanel.Open_Clicked
         Using Dialog As New OpenFileDialog
 
