@@ -34,12 +34,19 @@ Public Module IOSystemBase
         strmSave.Close()
     End Sub
 
+    ''' <summary>
+    ''' XmlSerializer takes no Hashtable, so the table is kept in the file as its DictionaryEntry
+    ''' array.
+    ''' </summary>
     Public Function ReadHashTableXMLFile(ByVal StrFileName As String) As Hashtable
-        Dim xmlfo As XmlSerializer = New XmlSerializer(GetType(Hashtable))
+        Dim xmlfo As XmlSerializer = New XmlSerializer(GetType(DictionaryEntry()))
         Dim strmLoad As FileStream = New FileStream(StrFileName, FileMode.Open)
         Dim tblSaved As Hashtable
         Try
-            tblSaved = CType(xmlfo.Deserialize(strmLoad), Hashtable)
+            tblSaved = New Hashtable
+            For Each Entry As DictionaryEntry In CType(xmlfo.Deserialize(strmLoad), DictionaryEntry())
+                tblSaved.Add(Entry.Key, Entry.Value)
+            Next
 
         Catch
             '-- An exception probably occurs because you switched between incompatible versions of Tester.
@@ -51,9 +58,11 @@ Public Module IOSystemBase
     End Function
 
     Public Sub WriteHashTableToXMLFile(ByVal strFileName As String, ByVal obj As Hashtable)
-        Dim xmlfo As XmlSerializer = New XmlSerializer(GetType(Hashtable))
-        Dim strmSave As FileStream = New FileStream(strFileName, FileMode.OpenOrCreate)
-        xmlfo.Serialize(strmSave, obj)
+        Dim xmlfo As XmlSerializer = New XmlSerializer(GetType(DictionaryEntry()))
+        Dim strmSave As FileStream = New FileStream(strFileName, FileMode.Create)
+        Dim Entries(obj.Count - 1) As DictionaryEntry
+        obj.CopyTo(Entries, 0)
+        xmlfo.Serialize(strmSave, Entries)
         strmSave.Close()
     End Sub
 
