@@ -26,7 +26,7 @@ Friend Module Dialogs
                                           answerWith(f)
                                       Catch ex As Exception
                                           failure = ex
-                                          f.Close()
+                                          If Not f.IsDisposed Then f.Close()
                                       End Try
                                       Return
                                   Next
@@ -55,7 +55,8 @@ Friend Module Dialogs
                End Sub
     End Function
 
-    ''' <summary>The answer to a colour dialog: the base colour at this index, then OK.</summary>
+    ''' <summary>The answer to a colour dialog: the swatch at this index (16 and up are the base
+    ''' colours, below them the blank custom ones), then OK.</summary>
     Function PickColor(ByVal index As Integer) As Action(Of Form)
         Return Sub(f)
                    Dim swatches As Control = f.Controls.Cast(Of Control)().First(Function(c) c.GetType.Name = "BaseColorControl")
@@ -71,6 +72,10 @@ Friend Module Dialogs
 
     Function IsMessageBox(ByVal f As Form) As Boolean
         Return f IsNot Nothing AndAlso f.GetType.Name = "MessageBoxForm"
+    End Function
+
+    Function IsSaveDialog(ByVal f As Form) As Boolean
+        Return f IsNot Nothing AndAlso f.Controls.OfType(Of Button)().Any(Function(b) b.Text = "Save")
     End Function
 
     Function TempFile(ByVal name As String) As String

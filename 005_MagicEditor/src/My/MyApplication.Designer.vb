@@ -20,7 +20,7 @@ Namespace My
         ''' Loads the texts of the forms from the language file beside the program.
         ''' </summary>
         Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Global.Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
-            LanguageDoc.Load(IO.Path.Combine(My.Application.Info.DirectoryPath, "Language.xml"))
+            LanguageDoc.Load(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Language.xml"))
         End Sub
     End Class
 End Namespace
