@@ -2,16 +2,10 @@ Imports CommonPlugIn
 
 ''' <summary>001_CommonPlugIn's CodeConfigDialog, driven through its OpenSavePanel.</summary>
 Public Class CommonPlugInTests
-    Private Function Opened() As CodeConfigDialog
-        Dim Dialog As New CodeConfigDialog
-        Dialog.Show()
-        Return Dialog
-    End Function
-
     <Fact>
     Public Sub The_panel_saves_and_loads_the_profile_with_each_AutoStructure()
         Dim FileName As String = TempFile("cobol.xml")
-        Using Dialog As CodeConfigDialog = Opened()
+        Using Dialog As CodeConfigDialog = Opened(Of CodeConfigDialog)()
             With Dialog
                 .txtTitle.Text = "COBOL"
                 .txtKeyWord.Text = "PERFORM"
@@ -23,7 +17,7 @@ Public Class CommonPlugInTests
             End With
         End Using
 
-        Using Dialog As CodeConfigDialog = Opened()
+        Using Dialog As CodeConfigDialog = Opened(Of CodeConfigDialog)()
             With Dialog
                 Answer(Sub() Press(.mOpenSavePanel.Controls(0)), PickFile(FileName))
                 Assert.Equal("COBOL", .txtTitle.Text)
@@ -37,7 +31,7 @@ Public Class CommonPlugInTests
 
     <Fact>
     Public Sub The_panel_exit_asks_then_closes()
-        Dim Dialog As CodeConfigDialog = Opened()
+        Dim Dialog As CodeConfigDialog = Opened(Of CodeConfigDialog)()
         Assert.True(IsMessageBox(Answer(Sub() Press(Dialog.mOpenSavePanel.Controls(2)), Reply("No"))))
         Assert.False(Dialog.IsDisposed)
         Answer(Sub() Press(Dialog.mOpenSavePanel.Controls(2)), Reply("Yes"))

@@ -70,6 +70,12 @@ Friend Module Dialogs
         GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
     End Sub
 
+    Function Opened(Of T As {Form, New})() As T
+        Dim Window As New T
+        Window.Show()
+        Return Window
+    End Function
+
     Function IsMessageBox(ByVal f As Form) As Boolean
         Return f IsNot Nothing AndAlso f.GetType.Name = "MessageBoxForm"
     End Function

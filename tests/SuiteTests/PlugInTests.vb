@@ -2,12 +2,6 @@ Imports PlugIn
 
 ''' <summary>002_PlugIn's CodeConfigDialog, driven as its user drives it.</summary>
 Public Class PlugInTests
-    Private Function Opened() As CodeConfigDialog
-        Dim Dialog As New CodeConfigDialog
-        Dialog.Show()
-        Return Dialog
-    End Function
-
     <Fact>
     Public Sub The_program_starts_with_CodeConfigDialog()
         Dim Shown As Form = Answer(Sub() Call New PlugIn.My.MyApplication().Run(New String() {}), Sub(f) f.Close())
@@ -17,7 +11,7 @@ Public Class PlugInTests
     <Fact>
     Public Sub Save_asks_for_a_path_once_and_Load_reads_the_profile_back()
         Dim FileName As String = TempFile("basic.xml")
-        Using Dialog As CodeConfigDialog = Opened()
+        Using Dialog As CodeConfigDialog = Opened(Of CodeConfigDialog)()
             With Dialog
                 .txtTitle.Text = "VB"
                 .txtLanguage.Text = "Visual Basic"
@@ -40,7 +34,7 @@ Public Class PlugInTests
             End With
         End Using
 
-        Using Dialog As CodeConfigDialog = Opened()
+        Using Dialog As CodeConfigDialog = Opened(Of CodeConfigDialog)()
             With Dialog
                 Answer(Sub() .btnLoad.PerformClick(), PickFile(FileName))
                 Assert.Equal("VB.NET", .txtTitle.Text)
@@ -62,7 +56,7 @@ Public Class PlugInTests
 
     <Fact>
     Public Sub Keywords_are_added_replaced_edited_and_deleted()
-        Using Dialog As CodeConfigDialog = Opened()
+        Using Dialog As CodeConfigDialog = Opened(Of CodeConfigDialog)()
             With Dialog
                 Assert.True(IsMessageBox(Answer(Sub() .btnKeyWordAdd.PerformClick(), Reply("OK"))))
                 Assert.Empty(.lstKeyWord.Items)
@@ -87,7 +81,7 @@ Public Class PlugInTests
 
     <Fact>
     Public Sub Separators_are_trimmed_kept_once_and_deleted()
-        Using Dialog As CodeConfigDialog = Opened()
+        Using Dialog As CodeConfigDialog = Opened(Of CodeConfigDialog)()
             With Dialog
                 Assert.True(IsMessageBox(Answer(Sub() .btnSplitAdd.PerformClick(), Reply("OK"))))
                 For Each Typed As String In {" ; ", ";", "   ", ","}
@@ -105,7 +99,7 @@ Public Class PlugInTests
 
     <Fact>
     Public Sub Colour_buttons_paint_their_preview_labels()
-        Using Dialog As CodeConfigDialog = Opened()
+        Using Dialog As CodeConfigDialog = Opened(Of CodeConfigDialog)()
             With Dialog
                 Answer(Sub() .btnBGColor.PerformClick(), PickColor(18))
                 Dim Back As Color = .lblBGColor.BackColor
@@ -131,7 +125,7 @@ Public Class PlugInTests
 
     <Fact>
     Public Sub Exit_asks_then_closes()
-        Dim Dialog As CodeConfigDialog = Opened()
+        Dim Dialog As CodeConfigDialog = Opened(Of CodeConfigDialog)()
         Assert.True(IsMessageBox(Answer(Sub() Dialog.btnExit.PerformClick(), Reply("No"))))
         Assert.False(Dialog.IsDisposed)
         Answer(Sub() Dialog.btnExit.PerformClick(), Reply("Yes"))
