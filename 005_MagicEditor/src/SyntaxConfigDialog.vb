@@ -162,6 +162,12 @@ Public Class SyntaxConfigDialog
 
     End Sub
 
+    Private Sub btnExit_Click() Handles MyOpenSavePanel.Exit_Clicked
+        If MsgBox("Exit?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            Me.Close()
+        End If
+    End Sub
+
     Private Sub btnBGColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackgroundColor.Click
         Using Dialog As New ColorDialog
             Dialog.Color = lblBGColor.BackColor

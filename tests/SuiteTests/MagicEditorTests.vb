@@ -21,6 +21,10 @@ Public Class MagicEditorTests
                       Assert.Equal({"加载", "保存", "退出"}, Main.MyOpenSavePanel.Controls.Cast(Of GUIEx.VistaButton).Select(Function(b) b.ButtonText))
                       Assert.Equal("代码折叠规则", Main.btnSyntaxRule.Text)
                       Assert.False(Main.btnSyntaxRule.Enabled)
+                      Assert.True(IsMessageBox(Answer(Sub() Press(Main.MyOpenSavePanel.Controls(2)), Reply("No"))))
+                      Assert.True(Main.Visible)
+                      Answer(Sub() Press(Main.MyOpenSavePanel.Controls(2)), Reply("Yes"))
+                      Assert.True(Main.IsDisposed)
                   End Sub)
     End Sub
 
