@@ -259,14 +259,14 @@ Public Class CodeConfigDialog
             ' Nothing.
             If mKeyword.ToolTips <> String.Empty Then
                 ' A multiline TextBox breaks lines only on CRLF, so bare LF breaks in the stored
-                ' text are widened for display.
-                txtToolTips.Text = mKeyword.ToolTips.Replace(vbLf, vbCrLf)
+                ' text are widened for display; CRLF breaks are kept as they are.
+                txtToolTips.Text = mKeyword.ToolTips.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             Else
                 txtToolTips.Text = ""
             End If
             chkIntellisense.Checked = mKeyword.Intellisense
             If mKeyword.AutoStructure <> String.Empty Then
-                txtAutoStru.Text = mKeyword.AutoStructure.Replace(vbLf, vbCrLf)
+                txtAutoStru.Text = mKeyword.AutoStructure.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             Else
                 txtAutoStru.Text = ""
             End If

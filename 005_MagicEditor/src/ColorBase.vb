@@ -72,17 +72,17 @@ Module ColorBase
             Third = HLSmax / 3
 
             If (luminance <= Half) Then
-                Magic2 = (luminance * (HLSmax + saturation) + Half) / HLSmax
+                Magic2 = (luminance * (HLSmax + saturation) + Half) \ HLSmax
             Else
-                Magic2 = luminance + (saturation - (luminance * saturation + Half) / HLSmax)
+                Magic2 = luminance + (saturation - (luminance * saturation + Half) \ HLSmax)
             End If
             Magic1 = 2 * luminance - Magic2
 
             ' Red and blue sample the hue a third of the circle either side of green; zHueToRGB
             ' wraps the shifted hue back into range.
-            R = (zHueToRGB(Magic1, Magic2, hue + Third) * kRGBmax + Half) / HLSmax
-            G = (zHueToRGB(Magic1, Magic2, hue) * kRGBmax + Half) / HLSmax
-            B = (zHueToRGB(Magic1, Magic2, hue - Third) * kRGBmax + Half) / HLSmax
+            R = (zHueToRGB(Magic1, Magic2, hue + Third) * kRGBmax + Half) \ HLSmax
+            G = (zHueToRGB(Magic1, Magic2, hue) * kRGBmax + Half) \ HLSmax
+            B = (zHueToRGB(Magic1, Magic2, hue - Third) * kRGBmax + Half) \ HLSmax
         End If
         'Make sure values of R, G, B are within range
         If R > 255 Then R = 255
@@ -109,11 +109,11 @@ Module ColorBase
 
         'Return value according to new Hue position
         If (hue < HLSmax / 6) Then
-            Return (n1 + (((n2 - n1) * hue + HLSmax / 12) / (HLSmax / 6)))
+            Return (n1 + (((n2 - n1) * hue + HLSmax / 12) \ (HLSmax / 6)))
         ElseIf (hue < HLSmax / 2) Then
             Return (n2)
         ElseIf (hue < HLSmax * 2 / 3) Then
-            Return (n1 + (((n2 - n1) * (HLSmax * 2 / 3 - hue) + HLSmax / 12) / (HLSmax / 6)))
+            Return (n1 + (((n2 - n1) * (HLSmax * 2 / 3 - hue) + HLSmax / 12) \ (HLSmax / 6)))
         Else
             Return (n1)
         End If

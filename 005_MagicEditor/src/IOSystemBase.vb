@@ -30,8 +30,11 @@ Public Module IOSystemBase
     Public Sub WriteHashTableToBinaryFile(ByVal strFileName As String, ByVal obj As Hashtable)
         Dim binfo As BinaryFormatter = New BinaryFormatter
         Dim strmSave As FileStream = New FileStream(strFileName, FileMode.OpenOrCreate)
-        binfo.Serialize(strmSave, obj)
-        strmSave.Close()
+        Try
+            binfo.Serialize(strmSave, obj)
+        Finally
+            strmSave.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -62,8 +65,11 @@ Public Module IOSystemBase
         Dim strmSave As FileStream = New FileStream(strFileName, FileMode.Create)
         Dim Entries(obj.Count - 1) As DictionaryEntry
         obj.CopyTo(Entries, 0)
-        xmlfo.Serialize(strmSave, Entries)
-        strmSave.Close()
+        Try
+            xmlfo.Serialize(strmSave, Entries)
+        Finally
+            strmSave.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -73,8 +79,11 @@ Public Module IOSystemBase
     Public Sub WriteObjectToXMLFile(ByVal obj As Object, ByVal mType As Type, ByVal FileName As String)
         Dim xml_Object As XmlSerializer = New XmlSerializer(mType)
         Dim StreamWriterObj As StreamWriter = New StreamWriter(FileName)
-        xml_Object.Serialize(StreamWriterObj, obj)
-        StreamWriterObj.Close()
+        Try
+            xml_Object.Serialize(StreamWriterObj, obj)
+        Finally
+            StreamWriterObj.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' The caller casts the result to mType. Unlike the Hashtable readers, errors from opening or
@@ -83,8 +92,12 @@ Public Module IOSystemBase
     Public Function ReadObjectFromXMLFile(ByVal mType As Type, ByVal FileName As String) As Object
         Dim xml_Object As XmlSerializer = New XmlSerializer(mType)
         Dim StreamReaderObj As StreamReader = New StreamReader(FileName)
-        Dim OutObject As Object = xml_Object.Deserialize(StreamReaderObj)
-        StreamReaderObj.Close()
+        Dim OutObject As Object
+        Try
+            OutObject = xml_Object.Deserialize(StreamReaderObj)
+        Finally
+            StreamReaderObj.Close()
+        End Try
         Return OutObject
     End Function
 

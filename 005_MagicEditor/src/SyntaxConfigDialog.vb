@@ -146,7 +146,7 @@ Public Class SyntaxConfigDialog
         ' without asking.
         If FileName = String.Empty Then
             Using Dialog As New SaveFileDialog
-                Dialog.InitialDirectory = Application.StartupPath + "\Config\"
+                Dialog.InitialDirectory = Application.StartupPath + "\CodeConfig\"
                 Dialog.Filter = "*.xml(XML)|*.xml"
                 If Dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                     FileName = Dialog.FileName
@@ -286,8 +286,8 @@ Public Class SyntaxConfigDialog
 
             If Not mLink.ToolTips = String.Empty Then
                 ' Stored text may use bare LF line breaks, and a multiline TextBox breaks lines
-                ' only on CRLF, so LF is widened before display.
-                txtToolTips.Text = mLink.ToolTips.Replace(vbLf, vbCrLf)
+                ' only on CRLF, so bare LF is widened before display and CRLF is kept.
+                txtToolTips.Text = mLink.ToolTips.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             Else
                 txtToolTips.Text = ""
             End If
@@ -295,7 +295,7 @@ Public Class SyntaxConfigDialog
             chkUseForIntellisense.Checked = mLink.Intellisense
 
             If Not mLink.AutoStructure = String.Empty Then
-                txtSyntaxStructure.Text = mLink.AutoStructure.Replace(vbLf, vbCrLf)
+                txtSyntaxStructure.Text = mLink.AutoStructure.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             Else
                 txtSyntaxStructure.Text = ""
             End If

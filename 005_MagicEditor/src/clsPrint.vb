@@ -22,10 +22,11 @@ Public Class clsPrint
 
     Sub PrintPreView()
         SetPage()
-        Dim PreDlg As New PrintPreviewDialog
-        PreDlg.Document = mPrintDoc
+        Using PreDlg As New PrintPreviewDialog
+            PreDlg.Document = mPrintDoc
 
-        PreDlg.ShowDialog()
+            PreDlg.ShowDialog()
+        End Using
 
         ' Removes the print wrapping. If the editor was wrapping, the width saved by SetPage is
         ' applied again.
@@ -36,25 +37,27 @@ Public Class clsPrint
     End Sub
 
     Sub PageSetup()
-        Dim PageSetupDlg As New PageSetupDialog
-        With PageSetupDlg
-            .Document = mPrintDoc
-            .PageSettings = mPrintDoc.DefaultPageSettings
-        End With
+        Using PageSetupDlg As New PageSetupDialog
+            With PageSetupDlg
+                .Document = mPrintDoc
+                .PageSettings = mPrintDoc.DefaultPageSettings
+            End With
 
-        If PageSetupDlg.ShowDialog() = DialogResult.OK Then
-            mPrintDoc.DefaultPageSettings = PageSetupDlg.PageSettings
-        End If
+            If PageSetupDlg.ShowDialog() = DialogResult.OK Then
+                mPrintDoc.DefaultPageSettings = PageSetupDlg.PageSettings
+            End If
+        End Using
     End Sub
     Sub Print()
         SetPage()
-        Dim PrintDlg As New PrintDialog
-        PrintDlg.Document = mPrintDoc
+        Using PrintDlg As New PrintDialog
+            PrintDlg.Document = mPrintDoc
 
 
-        If PrintDlg.ShowDialog = DialogResult.OK Then
-            mPrintDoc.Print()
-        End If
+            If PrintDlg.ShowDialog = DialogResult.OK Then
+                mPrintDoc.Print()
+            End If
+        End Using
 
         ' Same restore as after preview, and it runs whether or not the user confirmed the dialog.
         MyCodeBox.MainDocument.UnDoWrapWord()
@@ -81,13 +84,15 @@ Public Class clsPrint
         PrintFont = MyCodeBox.CodeFont
 
         ' Converts hundredths of an inch to screen pixels: 700 becomes 7, then 672 at 96 DPI.
-        PrintWidth /= 100
-        PrintWidth *= MyCodeBox.CreateGraphics.DpiX
+        Using ScreenGraphics As Graphics = MyCodeBox.CreateGraphics
+            PrintWidth /= 100
+            PrintWidth *= ScreenGraphics.DpiX
 
 
 
-        PrintHeight /= 100
-        PrintHeight *= MyCodeBox.CreateGraphics.DpiY
+            PrintHeight /= 100
+            PrintHeight *= ScreenGraphics.DpiY
+        End Using
 
         ' Floor drops a partial line at the bottom, so only whole lines count toward a page.
         LinesPerPage = Math.Floor(PrintHeight / PrintFont.Height)
@@ -95,6 +100,13 @@ Public Class clsPrint
 
         AlreadyPrintLines = 0
         NeedToPrintLines = MyCodeBox.MainDocument.MaxMemoryLineNumber
+    End Sub
+    ''' <summary>
+    ''' Each print job starts from the first line, so printing from the preview window after the
+    ''' preview has drawn its pages prints the document again instead of a blank page.
+    ''' </summary>
+    Private Sub PrintStart(ByVal sender As Object, ByVal ev As PrintEventArgs) Handles mPrintDoc.BeginPrint
+        AlreadyPrintLines = 0
     End Sub
     Private Sub PrintDraw(ByVal sender As Object, ByVal ev As PrintPageEventArgs) Handles mPrintDoc.PrintPage
 
@@ -104,7 +116,10 @@ Public Class clsPrint
         Dim g As Graphics = ev.Graphics
 
         ' Scales the top margin by DpiY/100, the same scaling SetPage applied to the page height.
-        Dim yVal As Integer = ev.MarginBounds.Top * 100 / MyCodeBox.CreateGraphics.DpiY
+        Dim yVal As Integer
+        Using ScreenGraphics As Graphics = MyCodeBox.CreateGraphics
+            yVal = ev.MarginBounds.Top * 100 / ScreenGraphics.DpiY
+        End Using
         Do While AlreadyPrintLines < NeedToPrintLines
             g.DrawString(MyCodeBox.MainDocument.MemoryLines(AlreadyPrintLines).Text, _
                     PrintFont, _

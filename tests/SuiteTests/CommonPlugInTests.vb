@@ -11,6 +11,9 @@ Public Class CommonPlugInTests
                 .txtKeyWord.Text = "PERFORM"
                 .txtAutoStru.Text = "PERFORM" & vbCrLf & "END-PERFORM"
                 .btnKeyWordAdd.PerformClick()
+                .lstKeyWord.SelectedItem = "PERFORM"
+                Press(.lstKeyWord, "OnDoubleClick")
+                .btnKeyWordAdd.PerformClick()
                 .txtSplit.Text = "."
                 .btnSplitAdd.PerformClick()
                 Assert.True(IsSaveDialog(Answer(Sub() Press(.mOpenSavePanel.Controls(1)), PickFile(FileName))))

@@ -39,6 +39,9 @@ Public Class MagicEditorTests
                           .txtKeyWord.Text = "Sub"
                           .txtSyntaxStructure.Text = "Sub ()" & vbCrLf & "End Sub"
                           .btnAddKeyWord.PerformClick()
+                          .lstKeyWord.SelectedItem = "Sub"
+                          Press(.lstKeyWord, "OnDoubleClick")
+                          .btnAddKeyWord.PerformClick()
                           .txtDelimit.Text = "("
                           .btnAddDelimit.PerformClick()
                           Answer(Sub() .btnSelectedBackgroundColor.PerformClick(), PickColor(40))
