@@ -21,10 +21,10 @@ Public Class SyntaxConfigDialog
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.Load, AddressOf CodeConfigDialog_Load
+        AddHandler Me.Load, AddressOf SyntaxConfigDialog_Load
     End Sub
 
-    Private Sub CodeConfigDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SyntaxConfigDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Text = GetTextInLanguageDoc("SyntaxConfig", TextMode.Text)
         MyOpenSavePanel.Open_Text = GetTextInLanguageDoc("Open", TextMode.Text)
         MyOpenSavePanel.Save_Text = GetTextInLanguageDoc("Save", TextMode.Text)
@@ -77,8 +77,8 @@ Public Class SyntaxConfigDialog
 
             mKeyword.Clear()
 
-            For Each link As clsKeyWord In .KeyWordList
-                mKeyword.Add(link.Word, link)
+            For Each KeyWord As clsKeyWord In .KeyWordList
+                mKeyword.Add(KeyWord.Word, KeyWord)
             Next
 
             RefreshWordList()
@@ -91,8 +91,8 @@ Public Class SyntaxConfigDialog
             lstDelimit.Items.Clear()
 
             If .SplitMark.Count > 0 Then
-                For Each link As String In .SplitMark
-                    lstDelimit.Items.Add(link)
+                For Each Delimit As String In .SplitMark
+                    lstDelimit.Items.Add(Delimit)
                 Next
             End If
 
@@ -115,29 +115,29 @@ Public Class SyntaxConfigDialog
             .SelectBackColor = lblSelectBackColor.BackColor
 
             ' The saved order follows dictionary enumeration, not the sorted list on screen.
-            Dim Keyword As New Generic.List(Of clsKeyWord)
-            Keyword.Clear()
-            For Each link As clsKeyWord In mKeyword.Values
-                Keyword.Add(link)
+            Dim WordList As New Generic.List(Of clsKeyWord)
+            WordList.Clear()
+            For Each KeyWord As clsKeyWord In mKeyword.Values
+                WordList.Add(KeyWord)
             Next
 
-            .KeyWordList = Keyword
+            .KeyWordList = WordList
 
             .SingleCommentMark = txtSingleComment.Text
             .BlockCommentStart = txtBlockCommentStartMark.Text
             .BlockCommentEnd = txtBlockCommentEndMark.Text
             .CommentColor = lblCommentColor.ForeColor
 
-            Dim Delimit As New Generic.List(Of String)
-            Delimit.Clear()
+            Dim DelimitList As New Generic.List(Of String)
+            DelimitList.Clear()
 
             If lstDelimit.Items.Count > 0 Then
                 For i As Integer = 0 To lstDelimit.Items.Count - 1
-                    Delimit.Add(lstDelimit.Items.Item(i).ToString)
+                    DelimitList.Add(lstDelimit.Items.Item(i).ToString)
                 Next
             End If
 
-            .SplitMark = Delimit
+            .SplitMark = DelimitList
 
         End With
 
@@ -226,19 +226,19 @@ Public Class SyntaxConfigDialog
             Exit Sub
         End If
 
-        Dim Mark As String
+        Dim WordText As String
 
         Dim Word As New clsKeyWord
 
         With Word
-            Mark = txtKeyWord.Text
+            WordText = txtKeyWord.Text
             ' Adding an existing word replaces its entry, so this button also edits. The key uses
             ' the default string comparer, so "If" and "if" are separate keywords.
-            If mKeyword.ContainsKey(Mark) Then
-                mKeyword.Remove(Mark)
+            If mKeyword.ContainsKey(WordText) Then
+                mKeyword.Remove(WordText)
             End If
 
-            .Word = Mark
+            .Word = WordText
             .WordColor = lblKeyWordColor.ForeColor
             .ToolTips = txtToolTips.Text
             .Intellisense = chkUseForIntellisense.Checked
@@ -246,7 +246,7 @@ Public Class SyntaxConfigDialog
             .AutoStructure = txtSyntaxStructure.Text
         End With
 
-        mKeyword.Add(Mark, Word)
+        mKeyword.Add(WordText, Word)
 
         RefreshWordList()
 
@@ -262,8 +262,8 @@ Public Class SyntaxConfigDialog
         If Not lstKeyWord.SelectedIndex = -1 Then
             ' The list shows each Word, which is also the dictionary key, so the selected text
             ' finds its entry.
-            Dim index As String = CType(lstKeyWord.SelectedItem.ToString, String)
-            mKeyword.Remove(index)
+            Dim WordText As String = lstKeyWord.SelectedItem.ToString
+            mKeyword.Remove(WordText)
         End If
         RefreshWordList()
     End Sub
@@ -279,23 +279,23 @@ Public Class SyntaxConfigDialog
 
     Private Sub lstKeyWord_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstKeyWord.DoubleClick
         If Not lstKeyWord.SelectedIndex = -1 Then
-            Dim index As String = CType(lstKeyWord.SelectedItem.ToString, String)
-            Dim mLink As clsKeyWord = mKeyword.Item(index)
-            txtKeyWord.Text = mLink.Word
-            lblKeyWordColor.ForeColor = mLink.WordColor
+            Dim WordText As String = lstKeyWord.SelectedItem.ToString
+            Dim KeyWord As clsKeyWord = mKeyword.Item(WordText)
+            txtKeyWord.Text = KeyWord.Word
+            lblKeyWordColor.ForeColor = KeyWord.WordColor
 
-            If Not mLink.ToolTips = String.Empty Then
+            If Not KeyWord.ToolTips = String.Empty Then
                 ' Stored text may use bare LF line breaks, and a multiline TextBox breaks lines
                 ' only on CRLF, so bare LF is widened before display and CRLF is kept.
-                txtToolTips.Text = mLink.ToolTips.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
+                txtToolTips.Text = KeyWord.ToolTips.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             Else
                 txtToolTips.Text = ""
             End If
 
-            chkUseForIntellisense.Checked = mLink.Intellisense
+            chkUseForIntellisense.Checked = KeyWord.Intellisense
 
-            If Not mLink.AutoStructure = String.Empty Then
-                txtSyntaxStructure.Text = mLink.AutoStructure.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
+            If Not KeyWord.AutoStructure = String.Empty Then
+                txtSyntaxStructure.Text = KeyWord.AutoStructure.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             Else
                 txtSyntaxStructure.Text = ""
             End If
@@ -307,8 +307,8 @@ Public Class SyntaxConfigDialog
     ''' </summary>
     Public Sub RefreshWordList()
         lstKeyWord.Items.Clear()
-        For Each link2 As clsKeyWord In mKeyword.Values
-            lstKeyWord.Items.Add(link2.Word)
+        For Each KeyWord As clsKeyWord In mKeyword.Values
+            lstKeyWord.Items.Add(KeyWord.Word)
         Next
     End Sub
 
@@ -326,14 +326,14 @@ Public Class SyntaxConfigDialog
 
         ' Trimming drops whitespace-only input. A plain space is already the default delimiter and
         ' is never stored.
-        Dim temp As String = txtDelimit.Text.Trim
+        Dim Delimit As String = txtDelimit.Text.Trim
 
-        If temp = String.Empty Then
+        If Delimit = String.Empty Then
             txtDelimit.Text = String.Empty
         Else
             ' Repeated delimiters are ignored, so each string appears once in SplitMark.
-            If Not lstDelimit.Items.Contains(temp) Then
-                lstDelimit.Items.Add(temp)
+            If Not lstDelimit.Items.Contains(Delimit) Then
+                lstDelimit.Items.Add(Delimit)
             End If
 
             txtDelimit.Text = String.Empty

@@ -79,9 +79,9 @@ Public Partial Class SyntaxRule
     Public Sub RefreshList()
         ' The list re-sorts itself by name, so the dictionary's order does not show.
         lstSyntaxKeyList.Items.Clear()
-        For Each _SynatNote As SyntaxKey In mSyntaxDic.Values
+        For Each _Item As SyntaxKey In mSyntaxDic.Values
             lstSyntaxKeyList.Items.Add(New ListViewItem( _
-            New String() {_SynatNote.KeyWord, _SynatNote.LV, _SynatNote.StartRule, _SynatNote.EndRule}))
+            New String() {_Item.KeyWord, _Item.LV, _Item.StartRule, _Item.EndRule}))
         Next
     End Sub
     ''' <summary>
@@ -89,8 +89,8 @@ Public Partial Class SyntaxRule
     ''' </summary>
     Private Sub YesCancelPanel_OK_Clicked() Handles MyYesCancelPanel.OK_Clicked
         mConfig.SytaxKeyList.Clear()
-        For Each _SynatNote As SyntaxKey In mSyntaxDic.Values
-            mConfig.SytaxKeyList.Add(_SynatNote)
+        For Each _Item As SyntaxKey In mSyntaxDic.Values
+            mConfig.SytaxKeyList.Add(_Item)
         Next
         Me.Close()
     End Sub
