@@ -22,23 +22,17 @@ Module ColorBase
     End Function
 
     Private Function GetColorHue(ByVal color As Color) As Integer
-        Dim c As Color
-        c = color
         ' GetHue returns 0 to 360 degrees; scaling by 240/360 maps 180 degrees to 120.
-        Return Round((c.GetHue) * (kHLSmax / 360))
+        Return Round((color.GetHue) * (kHLSmax / 360))
     End Function
     'eventually about color level
     Private Function GetColorLuminance(ByVal color As Color) As Integer
-        Dim c As Color
-        c = color
         ' GetBrightness and GetSaturation return 0 to 1, so results run from 0 to 240.
-        Return Round(c.GetBrightness * kHLSmax)
+        Return Round(color.GetBrightness * kHLSmax)
     End Function
     'eventually about color depth
     Private Function GetColorSaturation(ByVal color As Color) As Integer
-        Dim c As Color
-        c = color
-        Return Round(c.GetSaturation * kHLSmax)
+        Return Round(color.GetSaturation * kHLSmax)
     End Function
     Public Sub ColorRGBToHLS(ByVal color As Color, ByRef hue As Integer, ByRef luminance As Integer, ByRef saturation As Integer)
         '-- obtain the 3 essential color factors
@@ -85,10 +79,10 @@ Module ColorBase
             B = (zHueToRGB(Magic1, Magic2, hue - Third) * kRGBmax + Half) \ HLSmax
         End If
         'Make sure values of R, G, B are within range
-        If R > 255 Then R = 255
+        If R > kRGBmax Then R = kRGBmax
         ' Color.FromArgb throws for values above 255.
-        If G > 255 Then G = 255
-        If B > 255 Then B = 255
+        If G > kRGBmax Then G = kRGBmax
+        If B > kRGBmax Then B = kRGBmax
         Return Color.FromArgb(R, G, B)
     End Function
 
@@ -125,13 +119,13 @@ Module ColorBase
     ''' </summary>
     Function GetColorInteger(ByVal mColor As Color) As String
 
-        Dim Command As String = IIf(Hex$(mColor.R).Length = 1, "0" & Hex$(mColor.R), Hex$(mColor.R))  ' Red
-        Command &= IIf(Hex$(mColor.G).Length = 1, "0" & Hex$(mColor.G), Hex$(mColor.G))    ' Green
-        Command &= IIf(Hex$(mColor.B).Length = 1, "0" & Hex$(mColor.B), Hex$(mColor.B))    ' Blue
+        Dim ColorString As String = IIf(Hex$(mColor.R).Length = 1, "0" & Hex$(mColor.R), Hex$(mColor.R))  ' Red
+        ColorString &= IIf(Hex$(mColor.G).Length = 1, "0" & Hex$(mColor.G), Hex$(mColor.G))    ' Green
+        ColorString &= IIf(Hex$(mColor.B).Length = 1, "0" & Hex$(mColor.B), Hex$(mColor.B))    ' Blue
 
 
 
-        Return Command
+        Return ColorString
 
 
     End Function
