@@ -252,21 +252,21 @@ Public Class CodeConfigDialog
     Private Sub lstKeyWord_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstKeyWord.DoubleClick
         If lstKeyWord.SelectedIndex <> -1 Then
             Dim mKey As String = lstKeyWord.SelectedItem.ToString
-            Dim mKeyword As clsKeyWord = Me.mKeyword.Item(mKey)
-            txtKeyWord.Text = mKeyword.Word
-            lblKeyWordColor.ForeColor = mKeyword.WordColor
+            Dim mSelectedKey As clsKeyWord = mKeyword.Item(mKey)
+            txtKeyWord.Text = mSelectedKey.Word
+            lblKeyWordColor.ForeColor = mSelectedKey.WordColor
             ' A Nothing value also equals String.Empty here, so Replace is never called on
             ' Nothing.
-            If mKeyword.ToolTips <> String.Empty Then
+            If mSelectedKey.ToolTips <> String.Empty Then
                 ' A multiline TextBox breaks lines only on CRLF, so bare LF breaks in the stored
                 ' text are widened for display; CRLF breaks are kept as they are.
-                txtToolTips.Text = mKeyword.ToolTips.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
+                txtToolTips.Text = mSelectedKey.ToolTips.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             Else
                 txtToolTips.Text = ""
             End If
-            chkIntellisense.Checked = mKeyword.Intellisense
-            If mKeyword.AutoStructure <> String.Empty Then
-                txtAutoStru.Text = mKeyword.AutoStructure.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
+            chkIntellisense.Checked = mSelectedKey.Intellisense
+            If mSelectedKey.AutoStructure <> String.Empty Then
+                txtAutoStru.Text = mSelectedKey.AutoStructure.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             Else
                 txtAutoStru.Text = ""
             End If
