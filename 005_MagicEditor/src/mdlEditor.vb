@@ -32,8 +32,8 @@ Public Module mdlEditor
     ''' LanguageDoc is empty, the suffixed id itself is returned; for example, "Open" gives
     ''' "Open_Command".
     ''' </summary>
-    Function GetTextInLanguageDoc(ByVal TextId As String, Optional ByVal Index As TextMode = TextMode.Command) As String
-        Select Case Index
+    Function GetTextInLanguageDoc(ByVal TextId As String, Optional ByVal Mode As TextMode = TextMode.Command) As String
+        Select Case Mode
             Case TextMode.Command
                 TextId &= "_Command"
             Case TextMode.Text

@@ -73,7 +73,7 @@ Public Class clsDataStru
         End Set
     End Property
 
-    Public Sub AddSubData(ByVal msubDateItem As clsDataStru)
-        mSubData.Add(msubDateItem)
+    Public Sub AddSubData(ByVal SubDataItem As clsDataStru)
+        mSubData.Add(SubDataItem)
     End Sub
 End Class
